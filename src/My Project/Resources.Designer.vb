@@ -1,0 +1,24 @@
+Namespace My.Resources
+
+    'The strongly-typed resources of My Project/Resources.resx, read through My.Resources.
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If resourceMan Is Nothing Then
+                    resourceMan = New Global.System.Resources.ResourceManager("CharityShopClicker.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property CharityShopImage() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("CharityShopImage"), System.Drawing.Bitmap)
+            End Get
+        End Property
+    End Module
+End Namespace
