@@ -461,7 +461,7 @@ Public Class frmMain
     Public Async Function CheckForUpdates() As Task
         Dim x As MsgBoxResult
         Dim latestVersion As String = ""
-        Dim url As String = "https://updates.example/charity-shop-clicker/Version.txt"
+        Dim url As String = My.Settings.UpdateUrl
 
         Try
             ' Download the latest version number
