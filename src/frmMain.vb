@@ -140,6 +140,7 @@ Public Class frmMain
                 txtClothingCost.Text = data.ClothingCost
                 txtClothingOut.Text = data.ClothingOutput
                 txtClothingOwned.Text = data.ClothingOwned
+                txtDLCost.Text = data.DLCost
 
                 btnBricca.Text = ("Bric-a-Brac" & vbNewLine & "(£" & txtBriccaCost.Text & ")" & vbNewLine & "+" & "£" & txtBriccaOutput.Text & "/s")
                 btnHomeMedia.Text = ("Home Media" & vbNewLine & "(£" & txtHMCost.Text & ")" & vbNewLine & "+" & "£" & txtMediaOutput.Text & "/s")
@@ -147,6 +148,7 @@ Public Class frmMain
                 btnPRC.Text = ("PR Campaign" & vbNewLine & "(£" & txtPRCost.Text & ")")
                 btnTheGoodPlates.Text = ("Good Plates" & vbNewLine & "(£" & txtTGPCost.Text & ")")
                 btnLatestReleases.Text = ("Latest Releases" & vbNewLine & "(£" & txtLRCost.Text & ")")
+                btnDesignerLabels.Text = ("Designer Labels" & vbNewLine & "(£" & txtDLCost.Text & ")")
 
             End Using
             tssMessages.Text = "Game data loaded successfully!"
@@ -245,6 +247,7 @@ Public Class frmMain
         data.ClothingCost = txtClothingCost.Text
         data.ClothingOutput = txtClothingOut.Text
         data.ClothingOwned = txtClothingOwned.Text
+        data.DLCost = txtDLCost.Text
 
         'Serialize the data and save it to the file
         Dim serializer As New XmlSerializer(GetType(SaveData))
@@ -454,6 +457,7 @@ Public Class frmMain
         Public Property ClothingCost As String
         Public Property ClothingOutput As String
         Public Property ClothingOwned As String
+        Public Property DLCost As String
     End Class
 
 #End Region
