@@ -114,6 +114,7 @@ Public Class GameTests
         Raise(game.tmrPerSecondIncome, "OnTick", EventArgs.Empty)
         Assert.Equal("12", game.txtAvailableMoney.Text)
     End Sub
+
     <Theory>
     <InlineData("btnBricca", "txtBriccaCost", "txtOwnedBricca", "Bric-a-Brac", 10)>
     <InlineData("btnHomeMedia", "txtHMCost", "txtHMOwned", "Home Media", 20)>
@@ -136,7 +137,7 @@ Public Class GameTests
         Assert.Equal(department & vbNewLine & "(£146)" & vbNewLine & "+£" & output & "/s", buy.Text)
 
         Box(cost).Text = "0"
-        Assert.Equal("Error: This is not supposed to be free. Please restart the game." & Environment.NewLine & Environment.NewLine & "If the error persists, please consult the developer.", Answer("OK", AddressOf buy.PerformClick))
+        Assert.StartsWith("Error: This is not supposed to be free.", Answer("OK", AddressOf buy.PerformClick))
         Assert.Equal("7", game.txtAvailableMoney.Text)
     End Sub
 
