@@ -119,9 +119,15 @@ Public Class frmMain
             Dim serializer As New XmlSerializer(GetType(SaveData))
 
             Using reader As New StreamReader(filePath)
-                ' A malformed file makes Deserialize throw, and there is no Try block in this
-                ' handler.
-                Dim data As SaveData = CType(serializer.Deserialize(reader), SaveData)
+                ' A truncated or malformed file makes Deserialize throw; it is reported and the game
+                ' is left as it was.
+                Dim data As SaveData
+                Try
+                    data = CType(serializer.Deserialize(reader), SaveData)
+                Catch ex As InvalidOperationException
+                    MsgBox("Error loading game data:" & ex.Message, vbOKOnly + vbCritical, "Error")
+                    Exit Sub
+                End Try
 
                 ' This list must match the fields written in SaveGame. A value missing here keeps
                 ' whatever the textbox held before loading.
