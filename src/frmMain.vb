@@ -482,9 +482,9 @@ Public Class frmMain
                 latestVersion = latestVersion.Trim()
             End Using
 
-            ' The versions are compared as strings, not as numbers, so the downloaded file must
-            ' hold the same Major.Minor.Build form as currentVersion once trimmed.
-            If currentVersion < latestVersion Then
+            ' The versions are compared as numbers, part by part, so 1.0.10 is newer than 1.0.9. Text
+            ' that is not a version ends in the error message below.
+            If New Version(currentVersion) < New Version(latestVersion) Then
                 x = MsgBox("Version " & latestVersion & " is available." & Environment.NewLine & Environment.NewLine & "Open the GitHub page?", vbInformation + vbYesNo, "Update Available")
                 If x = MsgBoxResult.Yes Then
                     Dim p_process As New Process()
