@@ -172,11 +172,11 @@ Public Class frmMain
 
     Private Sub mnuExitGame_Click(sender As Object, e As EventArgs) Handles mnuExitGame.Click
 
-        Dim x As MsgBoxResult
+        Dim answer As MsgBoxResult
 
-        x = MsgBox("Are you sure you want to exit?" + Environment.NewLine + Environment.NewLine + "Your progress will be saved automatically.", vbQuestion + vbYesNo, "Close Shop")
+        answer = MsgBox("Are you sure you want to exit?" + Environment.NewLine + Environment.NewLine + "Your progress will be saved automatically.", vbQuestion + vbYesNo, "Close Shop")
 
-        If x = MsgBoxResult.Yes Then
+        If answer = MsgBoxResult.Yes Then
 
             ' Saving comes before Application.Exit so the confirmation message's promise holds.
             SaveGame()
@@ -469,7 +469,7 @@ Public Class frmMain
 #End Region
 
     Public Async Function CheckForUpdates() As Task
-        Dim x As MsgBoxResult
+        Dim answer As MsgBoxResult
         Dim latestVersion As String = ""
         Dim url As String = My.Settings.UpdateUrl
 
@@ -485,8 +485,8 @@ Public Class frmMain
             ' The versions are compared as numbers, part by part, so 1.0.10 is newer than 1.0.9. Text
             ' that is not a version ends in the error message below.
             If New Version(currentVersion) < New Version(latestVersion) Then
-                x = MsgBox("Version " & latestVersion & " is available." & Environment.NewLine & Environment.NewLine & "Open the GitHub page?", vbInformation + vbYesNo, "Update Available")
-                If x = MsgBoxResult.Yes Then
+                answer = MsgBox("Version " & latestVersion & " is available." & Environment.NewLine & Environment.NewLine & "Open the GitHub page?", vbInformation + vbYesNo, "Update Available")
+                If answer = MsgBoxResult.Yes Then
                     Dim p_process As New Process()
                     p_process.StartInfo.UseShellExecute = True
                     p_process.StartInfo.FileName = "https://updates.example/charity-shop-clicker/releases/latest"
