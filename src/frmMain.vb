@@ -40,7 +40,6 @@ Public Class frmMain
         Dim AvailableMoney As Long = txtAvailableMoney.Text
         Dim MoneyPerSecond As Long
         Dim BriccaCost As Long = txtBriccaCost.Text
-        Dim BriccaOutput As Long = txtBriccaOutput.Text
         Dim OwnedBricca As Long = txtOwnedBricca.Text
 
         If AvailableMoney < BriccaCost Then
@@ -290,7 +289,6 @@ Public Class frmMain
         Dim AvailableMoney As Long = txtAvailableMoney.Text
         Dim MoneyPerSecond As Long
         Dim HMCost As Long = txtHMCost.Text
-        Dim HMOutput As Long = txtMediaOutput.Text
         Dim OwnedHM As Long = txtHMOwned.Text
 
         If AvailableMoney < HMCost Then
@@ -384,7 +382,6 @@ Public Class frmMain
         Dim AvailableMoney As Long = txtAvailableMoney.Text
         Dim MoneyPerSecond As Long
         Dim ClothingCost As Long = txtClothingCost.Text
-        Dim ClothingOut As Long = txtClothingOut.Text
         Dim OwnedClothing As Long = txtClothingOwned.Text
 
         If AvailableMoney < ClothingCost Then
