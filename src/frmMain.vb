@@ -38,7 +38,6 @@ Public Class frmMain
         ' The hidden textboxes are the game's only store of state. Each is converted implicitly
         ' from its text, so it must always hold a whole number or the conversion throws.
         Dim AvailableMoney As Long = txtAvailableMoney.Text
-        Dim MoneyPerSecond As Long
         Dim BriccaCost As Long = txtBriccaCost.Text
         Dim OwnedBricca As Long = txtOwnedBricca.Text
 
@@ -55,13 +54,12 @@ Public Class frmMain
             BriccaCost = CLng(FormatNumber(BriccaCost * 1.1, 0))
 
             txtAvailableMoney.Text = AvailableMoney
-            txtMoneyPerSecond.Text = MoneyPerSecond
             txtBriccaCost.Text = BriccaCost
             btnBricca.Text = ("Bric-a-Brac" & vbNewLine & "(£" & txtBriccaCost.Text & ")" & vbNewLine & "+" & "£" & txtBriccaOutput.Text & "/s")
             OwnedBricca = OwnedBricca + 1
             txtOwnedBricca.Text = OwnedBricca
             ' CalculateMPS reads the owned count from txtOwnedBricca, so it must run after that
-            ' box is updated. It also replaces the value written to txtMoneyPerSecond above.
+            ' box is updated.
             CalculateMPS()
 
         End If
@@ -73,7 +71,7 @@ Public Class frmMain
     ''' returned False.
     ''' </summary>
     Private Function CalculateMPS()
-        Dim MoneyPerSecond As Long = CLng(txtMoneyPerSecond.Text)
+        Dim MoneyPerSecond As Long
 
         Dim BriccaNumber As Long = txtOwnedBricca.Text
         Dim BriccaUnitOut As Long = txtBriccaOutput.Text
@@ -287,7 +285,6 @@ Public Class frmMain
     Private Sub btnHomeMedia_Click(sender As Object, e As EventArgs) Handles btnHomeMedia.Click
 
         Dim AvailableMoney As Long = txtAvailableMoney.Text
-        Dim MoneyPerSecond As Long
         Dim HMCost As Long = txtHMCost.Text
         Dim OwnedHM As Long = txtHMOwned.Text
 
@@ -302,7 +299,6 @@ Public Class frmMain
             HMCost = CLng(FormatNumber(HMCost * 1.1, 0))
 
             txtAvailableMoney.Text = AvailableMoney
-            txtMoneyPerSecond.Text = MoneyPerSecond
             txtHMCost.Text = HMCost
             btnHomeMedia.Text = ("Home Media" & vbNewLine & "(£" & txtHMCost.Text & ")" & vbNewLine & "+" & "£" & txtMediaOutput.Text & "/s")
             OwnedHM = OwnedHM + 1
@@ -380,7 +376,6 @@ Public Class frmMain
     Private Sub btnClothing_Click(sender As Object, e As EventArgs) Handles btnClothing.Click
 
         Dim AvailableMoney As Long = txtAvailableMoney.Text
-        Dim MoneyPerSecond As Long
         Dim ClothingCost As Long = txtClothingCost.Text
         Dim OwnedClothing As Long = txtClothingOwned.Text
 
@@ -395,7 +390,6 @@ Public Class frmMain
             ClothingCost = CLng(FormatNumber(ClothingCost * 1.1, 0))
 
             txtAvailableMoney.Text = AvailableMoney
-            txtMoneyPerSecond.Text = MoneyPerSecond
             txtClothingCost.Text = ClothingCost
             btnClothing.Text = ("Clothing" & vbNewLine & "(£" & txtClothingCost.Text & ")" & vbNewLine & "+" & "£" & txtClothingOut.Text & "/s")
             OwnedClothing = OwnedClothing + 1
