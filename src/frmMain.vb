@@ -19,7 +19,7 @@ Public Class frmMain
         Dim AvailableMoney As Long = CLng(txtAvailableMoney.Text)
         ' MoneyPerClick starts at 1 and grows only through PR Campaign.
         Dim MoneyPerClick As Long = CLng(txtMoneyPerClick.Text)
-        Dim MoneyTotal As Long = CLng(FormatNumber(AvailableMoney + MoneyPerClick, 0))
+        Dim MoneyTotal As Long = AvailableMoney + MoneyPerClick
         txtAvailableMoney.Text = (MoneyTotal)
     End Sub
 
@@ -30,7 +30,7 @@ Public Class frmMain
         'Add money every second according to the amount in the money per second textbox
         Dim AvailableMoney As Long = CLng(txtAvailableMoney.Text)
         Dim MoneyPerSecond As Long = CLng(txtMoneyPerSecond.Text)
-        Dim MoneyTotal As Long = CLng(FormatNumber(AvailableMoney + MoneyPerSecond, 0))
+        Dim MoneyTotal As Long = AvailableMoney + MoneyPerSecond
         txtAvailableMoney.Text = (MoneyTotal)
     End Sub
 
